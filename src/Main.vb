@@ -547,6 +547,20 @@ Public Class Main
     Public sum_media_mobile As Integer = 0
     Public media_mobile_cpu As Integer = 0
     Dim media_mobile_cpu_old As Integer = 0
+    Private temp_max As Integer = Integer.MinValue, temp_min As Integer = Integer.MaxValue
+    ''' <summary>
+    ''' Every second the Statistics page shows the last reading, its moving average and the highest
+    ''' and lowest reading so far, and the chart gets the reading.
+    ''' </summary>
+    Private Sub Grafico_Tick(sender As Object, e As EventArgs) Handles Grafico.Tick
+        temp_max = Max(temp_max, cpu_avg_temp)
+        temp_min = Min(temp_min, cpu_avg_temp)
+        stats.Label1.Text = cpu_avg_temp & " °C"
+        stats.Label2.Text = media_mobile_cpu & " °C"
+        stats.Label3.Text = temp_max & " °C"
+        stats.Label4.Text = temp_min & " °C"
+        stats.Chart2.Series(0).Points.AddY(cpu_avg_temp)
+    End Sub
     Private Sub PictureBox8_MouseEnter(sender As Object, e As EventArgs) Handles disc.MouseEnter
 
     End Sub
