@@ -289,6 +289,22 @@ Public Class Fan
     End Sub
 
 
+    ''' <summary>
+    ''' Selects a mode as a click on its option does.
+    ''' </summary>
+    Friend Sub Select_mode(value As Integer)
+        Select Case value
+            Case 0
+                PictureBox5_Click(optm, New EventArgs())
+            Case 1
+                PictureBox1_Click_1(silent, New EventArgs())
+            Case 2
+                maximum_Click(maximum1, New EventArgs())
+            Case 3
+                custom_Click(custom, New EventArgs())
+        End Select
+    End Sub
+
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         ' Opens the fan-curve window.
         curve.Show()

@@ -11,7 +11,7 @@ Public Class Main
     Private Const WM_NCHITTEST As Integer = &H84
 
     Private mode As Integer = 0
-    Private fan_form As New Fan
+    Friend fan_form As New Fan
     Private set1 As New Settings
     Private stats As New Stats
     Private upd As New Update

@@ -212,10 +212,13 @@ Public Class Settings
             auto = 1
             write_log("Autocheck OFF")
         End If
+        ' The designer's Checked = True also lands here while the control is built, before any handle.
+        If IsHandleCreated Then Start.AUTO_DETECT = auto
     End Sub
 
     Private Sub ports_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ports.SelectedIndexChanged
         com = ports.SelectedItem
+        Start.SERIAL_PORT = com
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs)
@@ -319,7 +322,37 @@ Public Class Settings
         End Try
     End Sub
 
-    Private Sub CaricaConfigurazioneDefaultToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CaricaConfigurazioneDefaultToolStripMenuItem.Click
+    Private Sub CaricaUnaConfigurazioneDaFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CaricaUnaConfigurazioneDaFileToolStripMenuItem.Click
+        Try
+            Dim loading As New OpenFileDialog
+            loading.Filter = "EOLO Settings (*.eolo*)|*.eolo"
+            If loading.ShowDialog = DialogResult.OK Then
+                Start.Read_settings(loading.FileName)
+                Apply_settings()
+                write_log("Settings loaded from: " & loading.FileName)
+            End If
+        Catch
+        Finally
+        End Try
+    End Sub
 
+    Private Sub CaricaConfigurazioneDefaultToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CaricaConfigurazioneDefaultToolStripMenuItem.Click
+        Start.Default_settings()
+        Apply_settings()
+        write_log("Default settings restored")
+    End Sub
+
+    ''' <summary>
+    ''' Shows Start's values in the running program: this page's boxes and port, the language with
+    ''' its check mark, and the mode of the Fan page that Main shows.
+    ''' </summary>
+    Private Sub Apply_settings()
+        Settings_Load(Me, EventArgs.Empty)
+        If Start.LANGUAGE = 1 Then
+            ItalianToolStripMenuItem.PerformClick()
+        ElseIf Start.LANGUAGE = 0 Then
+            EnglishToolStripMenuItem.PerformClick()
+        End If
+        Main.fan_form.Select_mode(Start.FAN_MODE)
     End Sub
 End Class
