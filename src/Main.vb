@@ -549,10 +549,11 @@ Public Class Main
     Dim media_mobile_cpu_old As Integer = 0
     Private temp_max As Integer = Integer.MinValue, temp_min As Integer = Integer.MaxValue
     ''' <summary>
-    ''' Every second the Statistics page shows the last reading, its moving average and the highest
-    ''' and lowest reading so far, and the chart gets the reading.
+    ''' Every second, once Temperatura has read, the Statistics page shows the last reading, its moving
+    ''' average and the highest and lowest reading so far, and the chart gets the reading.
     ''' </summary>
     Private Sub Grafico_Tick(sender As Object, e As EventArgs) Handles Grafico.Tick
+        If times = 0 Then Return
         temp_max = Max(temp_max, cpu_avg_temp)
         temp_min = Min(temp_min, cpu_avg_temp)
         stats.Label1.Text = cpu_avg_temp & " °C"
