@@ -344,9 +344,11 @@ Public Class Settings
 
     ''' <summary>
     ''' Shows Start's values in the running program: this page's boxes and port, the language with
-    ''' its check mark, and the mode of the Fan page that Main shows.
+    ''' its check mark, and the mode of the Fan page that Main shows. `value` is read again first, so
+    ''' Settings_Load leaves the startup box as the Run key has it.
     ''' </summary>
     Private Sub Apply_settings()
+        value = regStartUp.GetValue("EOLO")
         Settings_Load(Me, EventArgs.Empty)
         If Start.LANGUAGE = 1 Then
             ItalianToolStripMenuItem.PerformClick()

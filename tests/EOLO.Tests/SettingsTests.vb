@@ -30,7 +30,11 @@ Public Class SettingsTests
         Run(String.Join(vbLf, {"1", "/dev/ttyUSB7", "0", "2", "1"}),
             Sub(form)
                 Dim settings = Page(Of Settings)(form)
+                settings.CheckBox1.Checked = True
                 Click(settings.CaricaConfigurazioneDefaultToolStripMenuItem)
+                ' Run at startup is not a stored setting: it stays as the Run key has it.
+                Assert.True(settings.CheckBox1.Checked)
+                settings.CheckBox1.Checked = False
                 Assert.True(settings.auto_port.Checked)
                 Assert.Equal("", settings.ports.SelectedItem)
                 Assert.False(settings.aggiorna_auto.Checked)
