@@ -45,7 +45,7 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
-    Sub The_moving_average_becomes_the_power_the_device_drives_until_disconnect()
+    Sub The_moving_average_becomes_the_power_the_device_drives()
         Hwmon_folder(90, 90, 90, 90)
         Using device As New Device(answering:=True)
             Run(Nothing,
@@ -57,7 +57,21 @@ Public Class DeviceTests
                     Device.Await(Function() device.Lines().Any(Function(l) l.StartsWith("Fan power")))
                     ' Optimized at 90 °C: 0.0094 * 8100 + 0.1241 * 90 - 7.0264 = 80.3, so 80.
                     Assert.Equal("Fan power: 80 %", device.Lines().Last())
+                    Click(form.statistics_label)
+                    Assert.Equal("80 %", Page(Of Stats)(form).Label6.Text)
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Disconnect_closes_the_port_and_the_device_gets_nothing_more()
+        Using device As New Device(answering:=True)
+            Run(Nothing,
+                Sub(form)
+                    Click(form.Connect)
+                    Device.Await(Function() device.Lines().Any(Function(l) l.StartsWith("Fan power")))
                     Click(form.disc)
+                    Assert.False(form.SerialPort1.IsOpen)
                     form.wait(0.5)
                     Dim count = device.Lines().Count
                     form.wait(2)
