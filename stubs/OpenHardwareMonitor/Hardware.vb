@@ -26,6 +26,7 @@ Namespace OpenHardwareMonitor.Hardware
     Public Class Computer
         Private Shared ReadOnly CpuDrivers As String() = {"coretemp", "k10temp", "cpu_thermal"}
         Private cpus As IHardware() = {}
+        Private opened As Boolean
 
         Public Property CPUEnabled As Boolean
         Public Property GPUEnabled As Boolean
@@ -37,7 +38,10 @@ Namespace OpenHardwareMonitor.Hardware
             End Get
         End Property
 
+        ''' <summary>Finds the CPU hardware once; later calls keep it, as the library's Open does.</summary>
         Public Sub Open()
+            If opened Then Return
+            opened = True
             Dim root As String = If(Environment.GetEnvironmentVariable("HWMON_ROOT"), "/sys/class/hwmon")
             If Not Directory.Exists(root) Then Return
             cpus = Directory.GetDirectories(root).OrderBy(Function(d) d).
