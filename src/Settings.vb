@@ -310,6 +310,7 @@ Public Class Settings
             saving.FileName = "Settings_EOLO_" & DateTime.Now.ToString("dMyy") & ".eolo"
             If saving.ShowDialog = DialogResult.OK Then
                 Dim path As String = saving.FileName
+                Start.FAN_MODE = Main.fan_form.mode.ToString
                 SaveSettings(path, CInt(Start.AUTO_DETECT.ToString), Start.SERIAL_PORT, Start.LANGUAGE.ToString, CInt(Start.FAN_MODE.ToString), CInt(Start.AUTO_UPDATE.ToString))
             End If
 

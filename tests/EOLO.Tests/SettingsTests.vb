@@ -8,9 +8,10 @@ Public Class SettingsTests
         Run(Nothing,
             Sub(form)
                 Dim settings = Page(Of Settings)(form)
+                Click(form.fan_form.silent)
                 Answer_dialog(exported)
                 Click(settings.SalvaConfigurazioneCorrenteToolStripMenuItem)
-                Assert.Equal({"0", "", "1", "0", "0"}, File.ReadAllLines(exported))
+                Assert.Equal({"0", "", "1", "1", "0"}, File.ReadAllLines(exported))
                 File.WriteAllLines(exported, {"1", "/dev/ttyUSB7", "0", "2", "1"})
                 Answer_dialog(exported)
                 Click(settings.CaricaUnaConfigurazioneDaFileToolStripMenuItem)
