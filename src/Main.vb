@@ -87,7 +87,7 @@ Public Class Main
         Dim toSend As String = talk
         Try
             If SerialPort1.IsOpen = False Then
-                SerialPort1.PortName = set1.ports.SelectedText
+                SerialPort1.PortName = set1.ports.SelectedItem
                 SerialPort1.Open()
                 x = 0
             Else
@@ -671,6 +671,7 @@ Public Class Main
             Start.FAN_MODE = fan_form.mode.ToString
             Dim file_to_save As String = appPath + "\settings.eolo"
             set1.SaveSettings(file_to_save, Start.AUTO_DETECT.ToString, Start.SERIAL_PORT, Start.LANGUAGE.ToString, Start.FAN_MODE.ToString, Start.AUTO_UPDATE.ToString)
+            computer.Close()
         Catch ex As Exception
         Finally
         End Try

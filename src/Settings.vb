@@ -14,9 +14,10 @@ Public Class Settings
 
     ''' <summary>
     ''' Field initializers run when the control is built, so this key is opened once and `value` is
-    ''' read once; `value` is never refreshed after the checkbox changes the entry.
+    ''' read once, for Settings_Load; the checkbox handler reads the entry afresh. The user's own key
+    ''' needs no elevation to be opened for writing.
     ''' </summary>
-    Dim regStartUp As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+    Dim regStartUp As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
     ''' <summary>
     ''' A missing entry yields Nothing, which VB compares as an empty string, so the startup box
     ''' shows unchecked.
@@ -70,10 +71,9 @@ Public Class Settings
                 SerialPort2.WriteTimeout = 500
                 SerialPort2.BaudRate = 9600
                 write_log("Prova: " & port)
-                ' Open sits outside the Try, so a port that cannot be opened throws out of
-                ' FindEolo.
-                SerialPort2.Open()
+                ' A port that cannot be opened, e.g. one in use, ends in the Catch like a silent one.
                 Try
+                    SerialPort2.Open()
                     Dim i As Integer = 1
                     ' Up to three probes per port; on success i is set to 3 and the increment to 4
                     ' ends the loop.
@@ -169,15 +169,15 @@ Public Class Settings
         If value <> Application.ExecutablePath.ToString Then
             CheckBox1.Checked = False
         Else
-            ' This fires the startup handler, but value already equals the path, so nothing is
+            ' This fires the startup handler, but the entry already equals the path, so nothing is
             ' written.
             CheckBox1.Checked = True
         End If
     End Sub
 
     ''' <summary>
-    ''' Writes five lines in fixed order: auto, com, lang, mode, agg_auto. Errors are swallowed and
-    ''' nothing is returned.
+    ''' Writes five lines in fixed order: auto, com, lang, mode, agg_auto. Returns Nothing, or the
+    ''' error's message when the file could not be written.
     ''' </summary>
     Public Function SaveSettings(save_path As String, auto As Integer, com As String, lang As String, mode As Integer, agg_auto As Integer) As String
         Try
@@ -189,7 +189,8 @@ Public Class Settings
                 outputFile.WriteLine(agg_auto)
                 outputFile.Close()
             End Using
-        Catch
+        Catch ex As Exception
+            Return ex.Message
         Finally
         End Try
 
@@ -232,7 +233,7 @@ Public Class Settings
     Private Sub CheckBox1_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         Try
             If CheckBox1.Checked = True Then
-                If value <> Application.ExecutablePath.ToString Then
+                If regStartUp.GetValue("EOLO") <> Application.ExecutablePath.ToString Then
                     regStartUp.CreateSubKey("EOLO")
                     regStartUp.SetValue("EOLO", Application.ExecutablePath.ToString)
                     write_log("EOLO Startup OK")
@@ -311,11 +312,9 @@ Public Class Settings
             If saving.ShowDialog = DialogResult.OK Then
                 Dim path As String = saving.FileName
                 Start.FAN_MODE = Main.fan_form.mode.ToString
-                SaveSettings(path, CInt(Start.AUTO_DETECT.ToString), Start.SERIAL_PORT, Start.LANGUAGE.ToString, CInt(Start.FAN_MODE.ToString), CInt(Start.AUTO_UPDATE.ToString))
+                Dim failed As String = SaveSettings(path, CInt(Start.AUTO_DETECT.ToString), Start.SERIAL_PORT, Start.LANGUAGE.ToString, CInt(Start.FAN_MODE.ToString), CInt(Start.AUTO_UPDATE.ToString))
+                write_log(If(failed Is Nothing, "Setting exported in: " & saving.FileName, "Setting not exported: " & failed))
             End If
-
-            ' Runs whether or not the dialog was confirmed.
-            write_log("Setting exported in: " & saving.FileName)
 
         Catch
         Finally

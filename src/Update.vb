@@ -101,6 +101,7 @@ Public Class Update
                 End If
 
             Catch ex As Exception
+                Status.Text = "Download error:" & ex.Message
             End Try
         Finally
 
@@ -242,6 +243,7 @@ Public Class Update
             ProgressBar1.Value = 0
             ProgressBar1.Value = 100
         End If
+        i = 0
         If CheckForInternetConnection() Then
 
             Try
@@ -296,6 +298,10 @@ Public Class Update
     Private Sub download_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles download.DownloadFileCompleted
         Dim size As Long
 
+        If e.Cancelled Or e.Error IsNot Nothing Then
+            Status.Text = "Download error:" & If(e.Error Is Nothing, " cancelled", e.Error.Message)
+            Return
+        End If
         size = My.Computer.FileSystem.GetFileInfo(System.Windows.Forms.Application.StartupPath + "/update.msi").Length
         If size < 10000 Then
             MsgBox("Download file not valid.", MsgBoxStyle.Information)
@@ -311,6 +317,10 @@ Public Class Update
     End Sub
 
     Private Sub download_driver_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles download_driver.DownloadFileCompleted
+        If e.Cancelled Or e.Error IsNot Nothing Then
+            Status.Text = "Download error:" & If(e.Error Is Nothing, " cancelled", e.Error.Message)
+            Return
+        End If
         System.Diagnostics.Process.Start(System.Windows.Forms.Application.StartupPath + "/driver.zip")
     End Sub
 

@@ -1,8 +1,8 @@
 # Sourced by start.sh and test.sh: sets up on Linux what EOLO takes from Windows and its hardware,
 # using the stand-ins of this folder (see README).
 stubs="$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)"
-# The Run key that Settings opens: Windows always has it, Mono's registry starts empty.
-mkdir -p /etc/mono/registry/LocalMachine/software/microsoft/windows/currentversion/run
+# The user's Run key that Settings opens: Windows always has it, Mono's registry starts empty.
+mkdir -p "$HOME/.mono/registry/CurrentUser/software/microsoft/windows/currentversion/run"
 # Paths written as appPath + "\settings.eolo".
 export MONO_IOMAP=all
 # The hwmon folder of stubs/ where the machine has none.

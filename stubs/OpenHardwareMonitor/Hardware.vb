@@ -48,6 +48,12 @@ Namespace OpenHardwareMonitor.Hardware
                 Where(Function(d) File.Exists(Path.Combine(d, "name")) AndAlso CpuDrivers.Contains(File.ReadAllText(Path.Combine(d, "name")).Trim())).
                 Select(Function(d) CType(New HwmonCpu(d), IHardware)).ToArray()
         End Sub
+
+        ''' <summary>Lets the CPU hardware go; a later Open finds it again.</summary>
+        Public Sub Close()
+            opened = False
+            cpus = {}
+        End Sub
     End Class
 
     Friend Class HwmonCpu

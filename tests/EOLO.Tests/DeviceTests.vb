@@ -34,13 +34,19 @@ Public Class DeviceTests
     <Fact>
     Sub Connect_with_nothing_answering_stays_not_connected()
         Using New Device(answering:=False)
-            Run(Nothing,
-                Sub(form)
-                    Click(form.Connect)
-                    form.wait(0.5)
-                    Assert.Equal("Not connected", form.status.Text)
-                    Assert.Contains("No EOLO device found", Page(Of Settings)(form).RichTextBox1.Text)
-                End Sub)
+            ' A listed port that cannot be opened: it is no terminal.
+            File.WriteAllText("/dev/ttyUSB1", "")
+            Try
+                Run(Nothing,
+                    Sub(form)
+                        Click(form.Connect)
+                        form.wait(0.5)
+                        Assert.Equal("Not connected", form.status.Text)
+                        Assert.Contains("No EOLO device found", Page(Of Settings)(form).RichTextBox1.Text)
+                    End Sub)
+            Finally
+                File.Delete("/dev/ttyUSB1")
+            End Try
         End Using
     End Sub
 

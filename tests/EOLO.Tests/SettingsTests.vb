@@ -69,14 +69,18 @@ Public Class SettingsTests
 
     <Fact>
     Sub The_startup_box_writes_and_removes_the_run_key_value()
+        ' The user's own key, which needs no elevation; the entry is there from an earlier start.
+        Dim key = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+        key.SetValue("EOLO", Application.ExecutablePath)
         Run(Nothing,
             Sub(form)
                 Dim settings = Page(Of Settings)(form)
-                Dim run = Function() Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run").GetValue("EOLO")
-                settings.CheckBox1.Checked = True
-                Assert.Equal(Application.ExecutablePath, run())
+                Assert.True(settings.CheckBox1.Checked)
                 settings.CheckBox1.Checked = False
-                Assert.Null(run())
+                Assert.Null(key.GetValue("EOLO"))
+                settings.CheckBox1.Checked = True
+                Assert.Equal(Application.ExecutablePath, key.GetValue("EOLO"))
+                settings.CheckBox1.Checked = False
             End Sub)
     End Sub
 
