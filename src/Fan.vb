@@ -72,7 +72,7 @@ Public Class Fan
     ''' Hovering shows white2 only on an unselected option. MouseLeave puts back white under the
     ''' same check.
     ''' </summary>
-    Private Sub PictureBox1_MouseEnter(sender As Object, e As EventArgs) Handles silent.MouseEnter
+    Private Sub silent_MouseEnter(sender As Object, e As EventArgs) Handles silent.MouseEnter
         If mode <> 1 Then
             silent.Image = My.Resources.white2
         End If
@@ -89,7 +89,7 @@ Public Class Fan
     ''' images and all four label fonts, so exactly one option looks selected. mode must be updated
     ''' so the hover handlers stop repainting this box.
     ''' </summary>
-    Private Sub PictureBox1_Click_1(sender As Object, e As EventArgs) Handles silent.Click
+    Private Sub silent_Click(sender As Object, e As EventArgs) Handles silent.Click
         If mode <> 1 Then
             silent.Image = My.Resources.blue
             optm.Image = My.Resources.white
@@ -104,7 +104,7 @@ Public Class Fan
         End If
     End Sub
 
-    Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles optm.Click
+    Private Sub optm_Click(sender As Object, e As EventArgs) Handles optm.Click
         If mode <> 0 Then
             silent.Image = My.Resources.white
             optm.Image = My.Resources.blue
@@ -119,13 +119,13 @@ Public Class Fan
         End If
     End Sub
 
-    Private Sub PictureBox5_MouseEnter(sender As Object, e As EventArgs) Handles optm.MouseEnter
+    Private Sub optm_MouseEnter(sender As Object, e As EventArgs) Handles optm.MouseEnter
         If mode <> 0 Then
             optm.Image = My.Resources.white2
         End If
     End Sub
 
-    Private Sub PictureBox5_MouseLeave(sender As Object, e As EventArgs) Handles optm.MouseLeave
+    Private Sub optm_MouseLeave(sender As Object, e As EventArgs) Handles optm.MouseLeave
         If mode <> 0 Then
             optm.Image = My.Resources.white
         End If
@@ -295,9 +295,9 @@ Public Class Fan
     Friend Sub Select_mode(value As Integer)
         Select Case value
             Case 0
-                PictureBox5_Click(optm, New EventArgs())
+                optm_Click(optm, New EventArgs())
             Case 1
-                PictureBox1_Click_1(silent, New EventArgs())
+                silent_Click(silent, New EventArgs())
             Case 2
                 maximum_Click(maximum1, New EventArgs())
             Case 3
@@ -317,7 +317,7 @@ Public Class Fan
         PictureBox1.BorderStyle = BorderStyle.Fixed3D
     End Sub
 
-    Private Sub PictureBox2_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseUp
+    Private Sub PictureBox1_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseUp
         PictureBox1.BorderStyle = BorderStyle.FixedSingle
     End Sub
 

@@ -24,7 +24,7 @@ Public Class Main
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
     End Sub
-    Private Sub Form1_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub Main_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         ' Draw border around the form's client area
         ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, Color.Black, ButtonBorderStyle.Solid)
     End Sub
@@ -167,7 +167,7 @@ Public Class Main
             Application.DoEvents()
         Loop
     End Sub
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Cambia_lingua(Start.LANGUAGE)
         wait(0.1)
         If Start.LANGUAGE = 0 Then
@@ -252,72 +252,66 @@ Public Class Main
         Start.LANGUAGE = value_lang
         Return Nothing
     End Function
-    Private Sub Update_panel_MouseLeave(sender As Object, e As EventArgs) Handles Fan_panel.MouseLeave
+    Private Sub Fan_panel_MouseLeave(sender As Object, e As EventArgs) Handles Fan_panel.MouseLeave
         Fan_panel.BackColor = Color.SteelBlue
     End Sub
 
-    Private Sub Panel5_MouseLeave(sender As Object, e As EventArgs) Handles Set_panel.MouseLeave
+    Private Sub Set_panel_MouseLeave(sender As Object, e As EventArgs) Handles Set_panel.MouseLeave
         Set_panel.BackColor = Color.SteelBlue
     End Sub
 
-    Private Sub Panel6_MouseLeave(sender As Object, e As EventArgs) Handles Update_panel.MouseLeave
+    Private Sub Update_panel_MouseLeave(sender As Object, e As EventArgs) Handles Update_panel.MouseLeave
         Update_panel.BackColor = Color.SteelBlue
     End Sub
 
-    Private Sub Panel8_MouseLeave(sender As Object, e As EventArgs) Handles Stats_panel.MouseLeave
+    Private Sub Stats_panel_MouseLeave(sender As Object, e As EventArgs) Handles Stats_panel.MouseLeave
         Stats_panel.BackColor = Color.SteelBlue
     End Sub
 
-    Private Sub Update_panel_MouseEnter(sender As Object, e As EventArgs) Handles Fan_panel.MouseEnter
+    Private Sub Fan_panel_MouseEnter(sender As Object, e As EventArgs) Handles Fan_panel.MouseEnter
         Fan_panel.BackColor = Color.DeepSkyBlue
     End Sub
 
-    Private Sub Panel5_MouseEnter(sender As Object, e As EventArgs) Handles Set_panel.MouseEnter
+    Private Sub Set_panel_MouseEnter(sender As Object, e As EventArgs) Handles Set_panel.MouseEnter
         Set_panel.BackColor = Color.DeepSkyBlue
     End Sub
 
-    Private Sub Panel6_MouseEnter(sender As Object, e As EventArgs) Handles Update_panel.MouseEnter
+    Private Sub Update_panel_MouseEnter(sender As Object, e As EventArgs) Handles Update_panel.MouseEnter
         Update_panel.BackColor = Color.DeepSkyBlue
     End Sub
 
-    Private Sub Panel8_MouseEnter(sender As Object, e As EventArgs) Handles Stats_panel.MouseEnter
+    Private Sub Stats_panel_MouseEnter(sender As Object, e As EventArgs) Handles Stats_panel.MouseEnter
         Stats_panel.BackColor = Color.DeepSkyBlue
     End Sub
 
-    Private Sub Label3_MouseLeave(sender As Object, e As EventArgs) Handles fan_label.MouseEnter
+    Private Sub fan_label_MouseEnter(sender As Object, e As EventArgs) Handles fan_label.MouseEnter
         Fan_panel.BackColor = Color.DeepSkyBlue
     End Sub
 
-    Private Sub Label3_MouseEnter(sender As Object, e As EventArgs) Handles fan_label.MouseLeave
+    Private Sub fan_label_MouseLeave(sender As Object, e As EventArgs) Handles fan_label.MouseLeave
         Fan_panel.BackColor = Color.SteelBlue
     End Sub
 
-    Private Sub Label4_MouseEnter(sender As Object, e As EventArgs) Handles update_label.MouseEnter
+    Private Sub update_label_MouseEnter(sender As Object, e As EventArgs) Handles update_label.MouseEnter
         Update_panel.BackColor = Color.DeepSkyBlue
     End Sub
 
-    Private Sub upd_MouseLeave1(sender As Object, e As EventArgs) Handles update_label.MouseLeave
+    Private Sub update_label_MouseLeave(sender As Object, e As EventArgs) Handles update_label.MouseLeave
         Update_panel.BackColor = Color.SteelBlue
     End Sub
 
-    Private Sub Label5_MouseEnter(sender As Object, e As EventArgs) Handles statistics_label.MouseEnter
+    Private Sub statistics_label_MouseEnter(sender As Object, e As EventArgs) Handles statistics_label.MouseEnter
         Stats_panel.BackColor = Color.DeepSkyBlue
 
     End Sub
 
-    Private Sub Stats_MouseLeave1(sender As Object, e As EventArgs) Handles statistics_label.MouseLeave
+    Private Sub statistics_label_MouseLeave(sender As Object, e As EventArgs) Handles statistics_label.MouseLeave
         Stats_panel.BackColor = Color.SteelBlue
     End Sub
-    Private Sub Set_MouseEnter(sender As Object, e As EventArgs) Handles settings_label.MouseEnter
+    Private Sub settings_label_MouseEnter(sender As Object, e As EventArgs) Handles settings_label.MouseEnter
         Set_panel.BackColor = Color.DeepSkyBlue
     End Sub
-    Private Sub Sets_MouseLeave1(sender As Object, e As EventArgs) Handles settings_label.MouseLeave
-        Set_panel.BackColor = Color.SteelBlue
-    End Sub
-    Private Sub Settings_MouseEnter(sender As Object, e As EventArgs) Handles settings_label.MouseEnter
-        Set_panel.BackColor = Color.DeepSkyBlue
-    End Sub
-    Private Sub Settings_MouseLeav(sender As Object, e As EventArgs) Handles settings_label.MouseLeave
+    Private Sub settings_label_MouseLeave(sender As Object, e As EventArgs) Handles settings_label.MouseLeave
         Set_panel.BackColor = Color.SteelBlue
     End Sub
     Private Sub PictureBox2_MouseEnter(sender As Object, e As EventArgs) Handles PictureBox2.MouseEnter
@@ -352,13 +346,13 @@ Public Class Main
     ''' Stores the offset from the window origin to the cursor, e.g. cursor (300,200) and window
     ''' (100,50) give (200,150), so the grabbed point stays under the cursor while moving.
     ''' </summary>
-    Private Sub pnlTopBorder_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles top_panel.MouseDown
+    Private Sub top_panel_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles top_panel.MouseDown
         '  'per il drag e drop
         xpos1 = MousePosition.X - Me.Location.X
         ypos1 = MousePosition.Y - Me.Location.Y
     End Sub
     Dim newpoint As Point
-    Private Sub pnlTopBorder_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles top_panel.MouseMove
+    Private Sub top_panel_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles top_panel.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             newpoint = MousePosition
             newpoint.X -= xpos1
@@ -366,7 +360,7 @@ Public Class Main
             Me.Location = newpoint
         End If
     End Sub
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Comunication.Tick
+    Private Sub Comunication_Tick(sender As Object, e As EventArgs) Handles Comunication.Tick
         ' The Integer is turned into its decimal text, e.g. 30 becomes "30", and written with no
         ' terminator; if the port is closed, this tick only opens it.
         Talking(Fanspeed(media_mobile_cpu))
@@ -409,7 +403,7 @@ Public Class Main
         set1.Size = Panel3.Size
         Panel3.Controls.Add(set1)
     End Sub
-    Private Sub Label4_Click(sender As Object, e As EventArgs) Handles update_label.Click
+    Private Sub update_label_Click(sender As Object, e As EventArgs) Handles update_label.Click
         fan_form.Hide()
         set1.Hide()
         stats.Hide()
@@ -452,7 +446,7 @@ Public Class Main
     ''' <summary>
     ''' When already connected, a click acts as a disconnect.
     ''' </summary>
-    Private Sub PictureBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Connect.Click
+    Private Sub Connect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Connect.Click
         If set1.auto_port.Checked Then
             set1.FindEolo()
             Threading.Thread.Sleep(1000)
@@ -562,16 +556,16 @@ Public Class Main
         stats.Label4.Text = temp_min & " °C"
         stats.Chart2.Series(0).Points.AddY(cpu_avg_temp)
     End Sub
-    Private Sub PictureBox8_MouseEnter(sender As Object, e As EventArgs) Handles disc.MouseEnter
+    Private Sub disc_MouseEnter(sender As Object, e As EventArgs) Handles disc.MouseEnter
 
     End Sub
-    Private Sub PictureBox8_MouseLeave(sender As Object, e As EventArgs) Handles disc.MouseLeave
+    Private Sub disc_MouseLeave(sender As Object, e As EventArgs) Handles disc.MouseLeave
 
     End Sub
     ''' <summary>
     ''' Pending replies are dropped before closing so they are not read on the next connect.
     ''' </summary>
-    Private Sub PictureBox8_Click_1(sender As Object, e As EventArgs) Handles disc.Click
+    Private Sub disc_Click(sender As Object, e As EventArgs) Handles disc.Click
         If connection_status = 0 Then
 
         Else
@@ -636,7 +630,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub Timer1_Tick_1(sender As Object, e As EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
 
     End Sub
@@ -656,7 +650,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub Panel1_Paint(sender As Object, e As PaintEventArgs) Handles top_panel.Paint
+    Private Sub top_panel_Paint(sender As Object, e As PaintEventArgs) Handles top_panel.Paint
 
     End Sub
 

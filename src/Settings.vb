@@ -198,7 +198,7 @@ Public Class Settings
     End Function
 
     Public auto As Integer
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles auto_port.CheckedChanged
+    Private Sub auto_port_CheckedChanged(sender As Object, e As EventArgs) Handles auto_port.CheckedChanged
 
         If auto_port.Checked = True Then
             PictureBox1.Enabled = False
@@ -230,7 +230,7 @@ Public Class Settings
 
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         Try
             If CheckBox1.Checked = True Then
                 If regStartUp.GetValue("EOLO") <> Application.ExecutablePath.ToString Then
@@ -291,7 +291,7 @@ Public Class Settings
 
     End Sub
 
-    Private Sub CheckBox5_CheckedChanged(sender As Object, e As EventArgs) Handles aggiorna_auto.CheckedChanged
+    Private Sub aggiorna_auto_CheckedChanged(sender As Object, e As EventArgs) Handles aggiorna_auto.CheckedChanged
         If aggiorna_auto.Checked = True Then
             Start.AUTO_UPDATE = 1
             write_log("AUTO UPDATE = 1")
