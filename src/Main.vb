@@ -161,9 +161,9 @@ Public Class Main
     ''' Busy-waits while pumping messages, so timer ticks and clicks can run inside the wait.
     ''' </summary>
     Public Sub wait(ByVal seconds As Single)
-        Static sec03 As Single
-        sec03 = DateAndTime.Timer
-        Do While DateAndTime.Timer < sec03 + seconds
+        Static wait_start As Single
+        wait_start = DateAndTime.Timer
+        Do While DateAndTime.Timer < wait_start + seconds
             Application.DoEvents()
         Loop
     End Sub
@@ -511,33 +511,34 @@ Public Class Main
             ' goes into the buffer.
             cpu_avg_temp = Convert.ToInt32(sum_temp / (count - 1))
 
-            ' Ring index for last_temp; wraps before writing so only slots 0 to k1 - 1 are used.
-            If c1 > k1 - 1 Then
-                c1 = 0
+            ' Ring index for last_temp; wraps before writing so only slots 0 to window_size - 1 are
+            ' used.
+            If next_slot > window_size - 1 Then
+                next_slot = 0
             End If
-            For j = 0 To k1 - 1
+            For j = 0 To window_size - 1
                 sum_media_mobile = sum_media_mobile + last_temp(j)
             Next
             ' The mean is taken before the new reading is stored, so it lags one tick. Empty slots
-            ' count as 0: one stored reading of 50 averages to 5, and the window fills after k1
-            ' readings (about 8 s).
-            media_mobile_cpu = sum_media_mobile / k1
+            ' count as 0: one stored reading of 50 averages to 5, and the window fills after
+            ' window_size readings (about 8 s).
+            media_mobile_cpu = sum_media_mobile / window_size
             ' A field, so it must be reset after each use or the next mean grows.
             sum_media_mobile = 0
-            last_temp(c1) = cpu_avg_temp
-            c1 = c1 + 1
+            last_temp(next_slot) = cpu_avg_temp
+            next_slot = next_slot + 1
             media_mobile_cpu_old = media_mobile_cpu
         Catch
         Finally
         End Try
     End Sub
     ''' <summary>
-    ''' Must stay declared above last_temp: field initializers run in text order, and last_temp(k1)
-    ''' gives k1 + 1 slots.
+    ''' Must stay declared above last_temp: field initializers run in text order, and
+    ''' last_temp(window_size) gives window_size + 1 slots.
     ''' </summary>
-    Public k1 As Integer = 10
-    Public last_temp(k1) As Integer
-    Private c1 As Integer = 0
+    Public window_size As Integer = 10
+    Public last_temp(window_size) As Integer
+    Private next_slot As Integer = 0
     Public sum_media_mobile As Integer = 0
     Public media_mobile_cpu As Integer = 0
     Dim media_mobile_cpu_old As Integer = 0

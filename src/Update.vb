@@ -9,7 +9,7 @@ Public Class Update
 
     Dim set1 As New Settings()
     Private version_progress As Integer = 0
-    Private i As Integer = 0
+    Private completed_shown As Integer = 0
     Private versione As Double
     Private version_path As String = System.Windows.Forms.Application.StartupPath + "/version"
     Private driver_path As String = System.Windows.Forms.Application.StartupPath + "/driver.zip"
@@ -18,9 +18,9 @@ Public Class Update
         Label4.Text = Math.Round(e.BytesReceived / (1000 * 1000), 2, MidpointRounding.AwayFromZero) & " / " & Math.Round(e.TotalBytesToReceive / (1000 * 1000), 2, MidpointRounding.AwayFromZero) & "MB"
         ProgressBar1.Value = e.ProgressPercentage
         Status.Text = "Download: " & ProgressBar1.Value & "%"
-        If ProgressBar1.Value = 100 And i = 0 Then
+        If ProgressBar1.Value = 100 And completed_shown = 0 Then
             Status.Text = "Download completato"
-            i = 1
+            completed_shown = 1
         End If
         If ProgressBar1.Value = ProgressBar1.Maximum Then
         End If
@@ -38,7 +38,7 @@ Public Class Update
 
         ProgressBar1.Value = 0
         Status.Text = "Update check"
-        i = 0
+        completed_shown = 0
         Checkversione()
 
         PictureBox1.Cursor = Cursors.Hand
@@ -243,7 +243,7 @@ Public Class Update
             ProgressBar1.Value = 0
             ProgressBar1.Value = 100
         End If
-        i = 0
+        completed_shown = 0
         If CheckForInternetConnection() Then
 
             Try
@@ -328,9 +328,9 @@ Public Class Update
         Label4.Text = Math.Round(e.BytesReceived / (1000 * 1000), 2, MidpointRounding.AwayFromZero) & " / " & Math.Round(e.TotalBytesToReceive / (1000 * 1000), 2, MidpointRounding.AwayFromZero) & "MB"
         ProgressBar1.Value = e.ProgressPercentage
         Status.Text = "Download: " & ProgressBar1.Value & "%"
-        If ProgressBar1.Value = 100 And i = 0 Then
+        If ProgressBar1.Value = 100 And completed_shown = 0 Then
             Status.Text = "Download completato"
-            i = 1
+            completed_shown = 1
         End If
         If ProgressBar1.Value = ProgressBar1.Maximum Then
         End If

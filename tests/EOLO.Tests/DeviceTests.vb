@@ -56,7 +56,7 @@ Public Class DeviceTests
         Using device As New Device(answering:=True)
             Run(Nothing,
                 Sub(form)
-                    For i = 0 To form.k1
+                    For i = 0 To form.window_size
                         form.last_temp(i) = 90
                     Next
                     Click(form.Connect)

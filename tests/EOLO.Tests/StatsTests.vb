@@ -13,7 +13,7 @@ Public Class StatsTests
                 Assert.Equal("44 °C", stats.Label3.Text)
                 Assert.Equal("44 °C", stats.Label4.Text)
                 ' The moving average lags one reading and counts the empty slots as 0.
-                Assert.Equal(CInt(44 * Math.Min(form.times - 1, form.k1) / form.k1), form.media_mobile_cpu)
+                Assert.Equal(CInt(44 * Math.Min(form.times - 1, form.window_size) / form.window_size), form.media_mobile_cpu)
                 Dim points = stats.Chart2.Series(0).Points.Count
                 Assert.InRange(points, 1, 3)
                 form.wait(1.1)
