@@ -14,8 +14,6 @@ Public Class Fan
     Private Sub Fan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
-        Dim new_f As New Settings
-
         'Label7 = 100%
         'Label6 = 80%
         'Label5 = 60%
@@ -29,7 +27,7 @@ Public Class Fan
         ' The mode codes are 0 optimized, 1 silent, 2 maximum and 3 custom. Any other value leaves
         ' every image empty and no label semibold. Only the selected label is changed; the others
         ' keep the font set in the designer.
-        Select Case Convert.ToInt32(mode)
+        Select Case mode
             Case 0
                 silent.Image = My.Resources.white
                 optm.Image = My.Resources.blue

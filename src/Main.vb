@@ -10,7 +10,6 @@ Public Class Main
     Private Const HTCAPTION As Integer = &H2
     Private Const WM_NCHITTEST As Integer = &H84
 
-    Private mode As Integer = 0
     Friend fan_form As New Fan
     Private set1 As New Settings
     Private stats As New Stats
@@ -43,15 +42,13 @@ Public Class Main
     ''' 0.
     ''' </summary>
     Public Function Check_conn() As Integer
-        Dim toSend As String
-        toSend = "?"
         Try
             If SerialPort1.IsOpen = False Then
                 SerialPort1.PortName = set1.ports.SelectedItem
                 SerialPort1.Open()
 
             End If
-            SerialPort1.Write(toSend)
+            SerialPort1.Write("?")
             Threading.Thread.Sleep(50)
         Catch
             connection_status = 0
@@ -84,7 +81,6 @@ Public Class Main
         Return connection_status
     End Function
     Public Function Talking(ByVal talk As String) As Integer
-        Dim toSend As String = talk
         Try
             If SerialPort1.IsOpen = False Then
                 SerialPort1.PortName = set1.ports.SelectedItem
@@ -96,8 +92,8 @@ Public Class Main
                 If SerialPort1.BytesToRead > 0 Then
                     TextBox1.Text = TextBox1.Text & SerialPort1.ReadLine()
                 End If
-                SerialPort1.Write(toSend)
-                TextBox1.Text = TextBox1.Text & toSend
+                SerialPort1.Write(talk)
+                TextBox1.Text = TextBox1.Text & talk
             End If
         Catch
             ' Setting 0 here makes connstatus_Tick stop Comunication within 250 ms.
@@ -110,7 +106,7 @@ Public Class Main
         Try
             ' fanspd is a field, so an unknown mode shows the message and reuses the previous
             ' tick's value.
-            Select Case Convert.ToInt32(fan_form.mode)
+            Select Case fan_form.mode
                 Case 1 'ott 5 99
                     ' Mode 1 curve, rounded to Integer on assignment; at 50 °C it gives 25.25 -
                     ' 15.285 + 0.0278 = 9.99, so 10, and at 70 °C it gives 28.
@@ -663,9 +659,9 @@ Public Class Main
     ''' </summary>
     Private Sub Main_Closing(sender As Object, e As CancelEventArgs) Handles MyBase.Closing
         Try
-            Start.FAN_MODE = fan_form.mode.ToString
+            Start.FAN_MODE = fan_form.mode
             Dim file_to_save As String = appPath + "\settings.eolo"
-            set1.SaveSettings(file_to_save, Start.AUTO_DETECT.ToString, Start.SERIAL_PORT, Start.LANGUAGE.ToString, Start.FAN_MODE.ToString, Start.AUTO_UPDATE.ToString)
+            set1.SaveSettings(file_to_save, Start.AUTO_DETECT, Start.SERIAL_PORT, Start.LANGUAGE.ToString, Start.FAN_MODE, Start.AUTO_UPDATE)
             computer.Close()
         Catch ex As Exception
         Finally

@@ -9,8 +9,6 @@ Public Class Settings
     Dim begin As String = "?"
     Dim response As String = ""
     Public appPath As String = Application.StartupPath
-    Dim stats_form As New Stats
-    Dim fan_form As New Fan
 
     ''' <summary>
     ''' Field initializers run when the control is built, so this key is opened once and `value` is
@@ -23,8 +21,6 @@ Public Class Settings
     ''' shows unchecked.
     ''' </summary>
     Dim value As String = regStartUp.GetValue("EOLO")
-    Dim input As String
-    Dim status_old As String = ""
 
     Public Function FindPort() As Integer
         Try
@@ -166,7 +162,7 @@ Public Class Settings
         Finally
         End Try
 
-        If value <> Application.ExecutablePath.ToString Then
+        If value <> Application.ExecutablePath Then
             CheckBox1.Checked = False
         Else
             ' This fires the startup handler, but the entry already equals the path, so nothing is
@@ -233,9 +229,9 @@ Public Class Settings
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         Try
             If CheckBox1.Checked = True Then
-                If regStartUp.GetValue("EOLO") <> Application.ExecutablePath.ToString Then
+                If regStartUp.GetValue("EOLO") <> Application.ExecutablePath Then
                     regStartUp.CreateSubKey("EOLO")
-                    regStartUp.SetValue("EOLO", Application.ExecutablePath.ToString)
+                    regStartUp.SetValue("EOLO", Application.ExecutablePath)
                     write_log("EOLO Startup OK")
                 End If
             Else
@@ -310,9 +306,8 @@ Public Class Settings
             ' plus the year.
             saving.FileName = "Settings_EOLO_" & DateTime.Now.ToString("dMyy") & ".eolo"
             If saving.ShowDialog = DialogResult.OK Then
-                Dim path As String = saving.FileName
-                Start.FAN_MODE = Main.fan_form.mode.ToString
-                Dim failed As String = SaveSettings(path, CInt(Start.AUTO_DETECT.ToString), Start.SERIAL_PORT, Start.LANGUAGE.ToString, CInt(Start.FAN_MODE.ToString), CInt(Start.AUTO_UPDATE.ToString))
+                Start.FAN_MODE = Main.fan_form.mode
+                Dim failed As String = SaveSettings(saving.FileName, Start.AUTO_DETECT, Start.SERIAL_PORT, Start.LANGUAGE.ToString, Start.FAN_MODE, Start.AUTO_UPDATE)
                 write_log(If(failed Is Nothing, "Setting exported in: " & saving.FileName, "Setting not exported: " & failed))
             End If
 

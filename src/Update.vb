@@ -8,7 +8,6 @@ Public Class Update
     Public WithEvents download_driver As System.Net.WebClient
 
     Dim set1 As New Settings()
-    Private version_progress As Integer = 0
     Private completed_shown As Integer = 0
     Private versione As Double
     Private version_path As String = System.Windows.Forms.Application.StartupPath + "/version"
@@ -249,7 +248,7 @@ Public Class Update
             Try
 
                 download_driver = New System.Net.WebClient
-                download_driver.DownloadFileAsync(New Uri("https://www.cynolin.com/EOLO/Driver/CH34x_Install_Windows_v3_4.zip"), System.Windows.Forms.Application.StartupPath + "/driver.zip")
+                download_driver.DownloadFileAsync(New Uri("https://www.cynolin.com/EOLO/Driver/CH34x_Install_Windows_v3_4.zip"), driver_path)
                 Label4.Visible = True
             Catch ex As Exception
                 MsgBox("Error - " & ex.Message)
@@ -321,7 +320,7 @@ Public Class Update
             Status.Text = "Download error:" & If(e.Error Is Nothing, " cancelled", e.Error.Message)
             Return
         End If
-        System.Diagnostics.Process.Start(System.Windows.Forms.Application.StartupPath + "/driver.zip")
+        System.Diagnostics.Process.Start(driver_path)
     End Sub
 
     Private Sub download_driver_DownloadProgressChanged(sender As Object, e As DownloadProgressChangedEventArgs) Handles download_driver.DownloadProgressChanged
